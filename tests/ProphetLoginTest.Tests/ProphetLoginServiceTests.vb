@@ -3,9 +3,6 @@ Imports Xunit
 
 <Collection("Login service stand-in")>
 Public Class ProphetLoginServiceTests
-    Public Sub New(ByVal standIn As LoginServiceStandIn)
-    End Sub
-
     <Fact>
     Public Sub AuthorizeAuthorize2AndAuthorizeMobileBringBackTheUsersUserAuth()
         Dim client As New ProphetLoginTest.ProphetLoginService.ProphetLoginService()
