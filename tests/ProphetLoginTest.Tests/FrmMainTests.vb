@@ -1,6 +1,6 @@
 Imports System.Reflection
-Imports LoginService
 Imports System.Windows.Forms
+Imports LoginService
 Imports ProphetLoginTest
 Imports Xunit
 
