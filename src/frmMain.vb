@@ -75,6 +75,7 @@ Public Class FrmMain
                     Else
                         sb.Append("Web Exception Occured: " & e.ToString())
                     End If
+                    resp.Close()
                 Else
                     sb.Append("Web Exception Occured: " & e.ToString())
                 End If
