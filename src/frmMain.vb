@@ -56,7 +56,7 @@ Public Class FrmMain
             sw.Stop()
 
             ' Display time taken to login
-            lblLoginTime.Text = String.Format("{0}.{1:000} (s.ms)", sw.Elapsed.Seconds, sw.Elapsed.Milliseconds)
+            lblLoginTime.Text = String.Format("{0}.{1:000} (s.ms)", Math.Floor(sw.Elapsed.TotalSeconds), sw.Elapsed.Milliseconds)
 
         End Try
     End Sub
