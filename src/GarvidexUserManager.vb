@@ -7,7 +7,7 @@ Imports System.Guid
 Public Class GarvidexUserManager
     Private Function ComputeHashString(ByVal password As String, ByVal salt As System.Guid) As String
         Dim HashValue As Byte()
-        Dim MessageBytes As Byte() = UnicodeEncoding.UTF8.GetBytes(password)
+        Dim MessageBytes As Byte() = Encoding.UTF8.GetBytes(password)
         Dim SaltValueBytes As Byte() = salt.ToByteArray()
 
         'Create a new Byte array that is the same size as 
